@@ -21,7 +21,6 @@ Namespace ASP
             MyBase.New()
             Me.AppRelativeVirtualPath = "~/error/bruteforcelockout.aspx"
             If Not __initialized Then
-                __stringResource = Me.ReadStringResource()
                 Dim dependencies(1) As String
                 dependencies(0) = "~/error/bruteforcelockout.aspx"
                 dependencies(1) = "~/error/bruteforcelockout.aspx.vb"
@@ -133,7 +132,7 @@ Namespace ASP
             parameterContainer.Controls(2).RenderControl(writer)
             parameterContainer.Controls(3).RenderControl(writer)
             Me.__PageInspector_BeginRenderTracing(New Object() {writer, PagePath, 621, 770, True})
-            Me.WriteUTF8ResourceString(writer, 0, 770, True)
+            writer.Write(vbCrLf & "<script type=""text/javascript"">" & vbCrLf & vbCrLf & "    var customCaptchaTextbox;" & vbCrLf & "    var customCaptchaLable;" & vbCrLf & vbCrLf & "    function pageLoad() {" & vbCrLf & "        customCaptchaTextbox = document.getElementById(""")
             Me.__PageInspector_EndRenderTracing(New Object() {writer})
             Me.__PageInspector_BeginRenderTracing(New Object() {writer, PagePath, 1391, 28, False})
             writer.Write(txtRadCaptcha.ClientID)
