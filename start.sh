@@ -6,4 +6,4 @@ dotnet build src/App.vbproj
 mkdir -p tmp
 fastcgi-mono-server4 /applications=/:"$PWD/src" /socket=tcp:127.0.0.1:9000 &
 trap "kill $!" EXIT
-nginx -p "$PWD" -c nginx.conf
+nginx -p "$PWD" -c nginx.conf -e nginx-error.log
