@@ -13,6 +13,10 @@ Public Class LockoutPageTests
         AppDomain.CurrentDomain.SetData(".:!MonoAspNetHostedApp!:.", "yes")
     End Sub
 
+    Private Shared Function Setting(ByVal key As String) As String
+        Return XDocument.Load(SiteRoot & "web.config").Descendants("add").First(Function(e) e.@key = key).@value
+    End Function
+
     Private Class PageRequest
         Inherits SimpleWorkerRequest
 
@@ -67,8 +71,7 @@ Public Class LockoutPageTests
     Public Sub OpeningThePageShowsTheCaptchaInTheSiteStyle()
         Send()
 
-        Dim baseColor As String = XDocument.Load(SiteRoot & "web.config").Descendants("add").First(Function(e) e.@key = "BaseColor").@value
-        Assert.Contains(".BaseColor { background-color: " & baseColor & "; }", html)
+        Assert.Contains(".BaseColor { background-color: " & Setting("BaseColor") & "; }", html)
         Assert.Contains("document.getElementById(""txtRadCaptcha"")", html)
         Assert.Contains("<img src=""data:image/png;base64,", html)
         Assert.Contains("name=""RadCaptcha1$Answer""", html)
@@ -90,8 +93,7 @@ Public Class LockoutPageTests
     Public Sub WrongCodeAlertsTheSiemAndLocksTheFormUntilTheTimerTicks()
         session("UserID") = "jsmith"
         session("LoginFailureCount") = "3"
-        Dim config = XDocument.Load(SiteRoot & "web.config").Descendants("add")
-        Using siem As New UdpClient(New IPEndPoint(IPAddress.Loopback, CInt(config.First(Function(e) e.@key = "SIEMPort").@value)))
+        Using siem As New UdpClient(New IPEndPoint(IPAddress.Loopback, CInt(Setting("SIEMPort"))))
             siem.Client.ReceiveTimeout = 5000
             Send()
 
