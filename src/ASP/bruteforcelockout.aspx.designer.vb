@@ -111,9 +111,8 @@ Namespace ASP
             Dim ctrl As New HtmlControls.HtmlHead("head")
             Head1 = ctrl
             ctrl.ID = "Head1"
-            Dim iconLink As HtmlControls.HtmlLink = Me.__BuildControl__control3()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(iconLink)
+            parser.AddParsedSubObject(Me.__BuildControl__control3())
             parser.AddParsedSubObject(Me.__BuildControl__control4())
             parser.AddParsedSubObject(Me.__BuildControl__control5())
             parser.AddParsedSubObject(Me.__BuildControllitHead())
@@ -325,9 +324,8 @@ Namespace ASP
             ctrl.CssClass = "stLink2"
             ctrl.ValidationGroup = "SubmitInfo"
             ctrl.CausesValidation = True
-            Dim caption As LiteralControl = Me.__BuildControl__control16()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(caption)
+            parser.AddParsedSubObject(Me.__BuildControl__control16())
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 3971, 149, False})
             Return ctrl
         End Function
@@ -369,9 +367,8 @@ Namespace ASP
             Dim ctrl As New Telerik.Web.UI.RadCodeBlock()
             RadCodeBlock1 = ctrl
             ctrl.ID = "RadCodeBlock1"
-            Dim headerStart As LiteralControl = Me.__BuildControl__control10()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(headerStart)
+            parser.AddParsedSubObject(Me.__BuildControl__control10())
             parser.AddParsedSubObject(Me.__BuildControlPasswordstateLogo())
             parser.AddParsedSubObject(Me.__BuildControl__control11())
             parser.AddParsedSubObject(Me.__BuildControlImage2())
@@ -419,9 +416,8 @@ Namespace ASP
             Dim ctrl As New HtmlControls.HtmlForm()
             form1 = ctrl
             ctrl.ID = "form1"
-            Dim leading As LiteralControl = Me.__BuildControl__control7()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(leading)
+            parser.AddParsedSubObject(Me.__BuildControl__control7())
             parser.AddParsedSubObject(Me.__BuildControlRadScriptManager1())
             parser.AddParsedSubObject(Me.__BuildControl__control8())
             parser.AddParsedSubObject(Me.__BuildControlTimer1())
@@ -445,9 +441,8 @@ Namespace ASP
         Private Sub __BuildControlTree(ByVal __ctrl As error_bruteforcelockout_aspx)
             __ctrl.ViewStateEncryptionMode = System.Web.UI.ViewStateEncryptionMode.Always
             Me.InitializeCulture()
-            Dim docType As LiteralControl = Me.__BuildControl__control2()
             Dim parser As IParserAccessor = __ctrl
-            parser.AddParsedSubObject(docType)
+            parser.AddParsedSubObject(Me.__BuildControl__control2())
             parser.AddParsedSubObject(Me.__BuildControlHead1())
             parser.AddParsedSubObject(Me.__BuildControl__control6())
             parser.AddParsedSubObject(Me.__BuildControlform1())
