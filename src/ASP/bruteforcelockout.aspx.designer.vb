@@ -8,7 +8,6 @@ Namespace ASP
         Inherits Global.error_bruteforcelockout
 
         Private Shared __initialized As Boolean
-        Private Shared __stringResource As Object
         Private Shared __fileDependencies As Object
         Private Shared __PageInspector_SetTraceDataMethod As MethodInfo = __PageInspector_LoadHelper("SetTraceData")
         Private Shared __PageInspector_BeginRenderTracingMethod As MethodInfo = __PageInspector_LoadHelper("BeginRenderTracing")
@@ -452,7 +451,6 @@ Namespace ASP
         <DebuggerNonUserCode()>
         Protected Overrides Sub FrameworkInitialize()
             MyBase.FrameworkInitialize()
-            Me.SetStringResourcePointer(__stringResource, 0)
             Me.__BuildControlTree(Me)
             Me.AddWrappedFileDependencies(__fileDependencies)
             Me.Request.ValidateInput()
